@@ -244,10 +244,13 @@ Public Class Form1
             ConnSQL.Dispose()
         End Try
 
-        ' With no matching row the survey still opens, with an empty question and empty buttons.
-        ' Only a database error keeps it closed.
-        If iError = 0 Then
+        ' With no matching row the survey stays closed and Form1 tells so. A database error also
+        ' keeps it closed.
+        If iError = 0 And pregunta <> "" Then
             Encuesta(ID, SID, pregunta, pregID, bt01, bt02, bt03, bt04)
+        ElseIf iError = 0 Then
+            LblStatus.Text = "No hay encuesta disponible"
+            LblStatus.Visible = True
         End If
 
     End Sub
