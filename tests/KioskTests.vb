@@ -35,6 +35,11 @@ Public Module KioskTests
         Equal("Oferta #1", Forms.Form1.LblStatus.Text, "status")
         Click(Forms.FrmOfertas.btBack)
         Equal("C:\Imagenes\3.jpg", Picture(), "back from the first picture")
+        Click(Forms.FrmOfertas.PB1)
+        Check(Shown(Of BelbeTro.FrmTarjeta)() AndAlso Not Shown(Of BelbeTro.FrmOfertas)(), "a click on the picture did not open the card screen")
+        Check(Forms.Form1.TmrVerOfertas.Enabled, "the offers will not come back")
+        Click(Forms.Form1.btOfertas)
+        Check(Shown(Of BelbeTro.FrmOfertas)() AndAlso Not Shown(Of BelbeTro.FrmTarjeta)(), "btOfertas did not bring the offers back")
     End Sub
 
     Public Sub Survey()

@@ -18,7 +18,7 @@ Public Module Runner
         Dim watchdog As New Thread(AddressOf Watch) With {.IsBackground = True}
         watchdog.Start()
         Run("start: FrmMain shows Form1 with the store's name", AddressOf KioskTests.Start)
-        Run("offers: served pictures, back and forward wrap", AddressOf KioskTests.Offers)
+        Run("offers: served pictures, back and forward wrap, a click opens the card screen", AddressOf KioskTests.Offers)
         Run("survey: an answer lands in SurveyStats", AddressOf KioskTests.Survey)
         Run("survey: a kiosk with no question is told so", AddressOf KioskTests.SurveyWithoutQuestion)
         Run("card: an ID shows its FrmDatos and btCerrar goes back", AddressOf KioskTests.Card)
