@@ -343,7 +343,7 @@ Public Class Form1
 
             server.UseDefaultCredentials = False
             server.Credentials = New System.Net.NetworkCredential(sMainEmail, sPass)
-            server.Port = 25
+            server.Port = iPort
             server.EnableSsl = True
             server.Host = sServer
             email = New System.Net.Mail.MailMessage()

@@ -29,7 +29,7 @@ CREATE TABLE TAR.ATC.dbo.REP_CLIENTE_PARA_CORREO_KIOSCO (identificacion varchar(
 INSERT INTO Verifica.dbo.Parametros VALUES ('01', '127.0.0.1:8080', 'Ofertas', 'BelbeTro', 3);
 INSERT INTO Verifica.dbo.SurveyQuest (KioscoID, StoreID, Question, Button1, Button2, Button3, Button4)
   VALUES ('01', '1', '¿Como fue su experiencia de compra?', 'Muy satisfactoria', 'Satisfactoria', 'Poco satisfactoria', 'Insatisfactoria');
-INSERT INTO Verifica.dbo.SendMail VALUES ('127.0.0.1', '25', 'kiosco@belbetro.test', 'kiosco', 'kiosco@belbetro.test',
+INSERT INTO Verifica.dbo.SendMail VALUES ('127.0.0.1', '2525', 'kiosco@belbetro.test', 'kiosco', 'kiosco@belbetro.test',
   'tarjetas@belbetro.test', 'Nueva solicitud de tarjeta:');
 
 INSERT INTO HQ1.dbo.Store VALUES (1, 'Tienda Central');
