@@ -40,13 +40,16 @@ Public Module KioskTests
         Check(Forms.Form1.TmrVerOfertas.Enabled, "the offers will not come back")
         Click(Forms.Form1.btOfertas)
         Check(Shown(Of BelbeTro.FrmOfertas)() AndAlso Not Shown(Of BelbeTro.FrmTarjeta)(), "btOfertas did not bring the offers back")
+        Check(Not Forms.Form1.TmrVerOfertas.Enabled, "the offers timer still runs under the offers")
     End Sub
 
     Public Sub Survey()
         Dim sql As String = "SELECT COUNT(*) FROM Verifica.dbo.SurveyStats WHERE KioscoID = @p0 AND StoreID = @p1 AND ActionID = @p2"
         Dim before As Object = Scalar(sql, "01", "1", "2")
+        Click(Forms.Form1.btTarjeta)
         Click(Forms.Form1.BtEncuesta)
         Check(Forms.Form1.Panel1.Controls.Contains(Forms.FrmEncuesta) AndAlso Forms.FrmEncuesta.Visible, "the survey is not shown")
+        Check(Not Forms.Form1.TmrVerOfertas.Enabled, "the offers timer still runs under the survey")
         Equal(Scalar("SELECT Question FROM Verifica.dbo.SurveyQuest WHERE KioscoID = @p0", "01"), Forms.FrmEncuesta.lblQuestion.Text, "question")
         Click(Forms.FrmEncuesta.BT2)
         Equal(CLng(before) + 1, CLng(Scalar(sql, "01", "1", "2")), "SurveyStats rows")
@@ -172,6 +175,7 @@ Public Module KioskTests
 
     Public Sub RequestEmpty()
         Click(Forms.Form1.btSolicitud)
+        Check(Not Forms.Form1.TmrVerOfertas.Enabled, "the offers timer still runs under the request form")
         Click(Forms.FrmSolicitud.btClean)
         Dim before As Long = Requests()
         Click(Forms.FrmSolicitud.btRequest)

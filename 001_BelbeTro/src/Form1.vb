@@ -35,8 +35,8 @@ Public Class Form1
             FrmSolicitud.Close()
         End If
 
-        ' The timer is 60000 ms, so offers return after a minute. Nothing in this form disables
-        ' it, so from then on offers are reshown every minute.
+        ' The timer is 60000 ms, so offers return after a minute. Offers, the survey and the request
+        ' form stop it, so it runs only while the card view is shown.
         TmrVerOfertas.Enabled = True
 
     End Sub
@@ -93,6 +93,7 @@ Public Class Form1
         Panel1.Controls.Add(FrmOfertas)
         FrmOfertas.Show()
         FrmOfertas.Location = New Point(0, 0)
+        TmrVerOfertas.Enabled = False
 
         If Application.OpenForms.OfType(Of FrmTarjeta).Any = True Then
             FrmTarjeta.Close()
@@ -133,6 +134,7 @@ Public Class Form1
         Panel1.Controls.Add(FrmEncuesta)
         FrmEncuesta.Show()
         FrmEncuesta.Location = New Point(0, 0)
+        TmrVerOfertas.Enabled = False
 
 
         If Application.OpenForms.OfType(Of FrmTarjeta).Any = True Then
@@ -158,6 +160,7 @@ Public Class Form1
         Panel1.Controls.Add(FrmSolicitud)
         FrmSolicitud.Show()
         FrmSolicitud.Location = New Point(0, 0)
+        TmrVerOfertas.Enabled = False
 
 
         If Application.OpenForms.OfType(Of FrmTarjeta).Any = True Then
