@@ -141,6 +141,20 @@ Public Module KioskTests
         Equal(3L, LastAction(Holder), "KioscoStats.ActionID")
     End Sub
 
+    Public Sub PrintFailed()
+        Scalar("INSERT INTO TAR.ATC.dbo.REP_CLIENTE_PARA_CORREO_KIOSCO (identificacion, fecha_tran, n_documento, descrip_documento, credito, saldo) VALUES (@p0, '11/25/2026', 'AJ-0001', 'AJUSTE', 0, 320.5)", Holder)
+        Try
+            OpenCard(Holder)
+            Directory.CreateDirectory("Impresora")
+            Dim jobs As Integer = Directory.GetFiles("Impresora").Length
+            Click(Forms.FrmDatos.Bt_Print)
+            Equal(jobs, Directory.GetFiles("Impresora").Length, "print jobs")
+            Equal("No se pudo imprimir", Forms.FrmDatos.lblStatus.Text, "status")
+        Finally
+            Scalar("DELETE FROM TAR.ATC.dbo.REP_CLIENTE_PARA_CORREO_KIOSCO WHERE n_documento = 'AJ-0001'")
+        End Try
+    End Sub
+
     Public Sub NoStatement()
         OpenCard("4-555-777")
         Equal("PEDRO RIOS", Forms.FrmDatos.lblName.Text, "name")

@@ -26,6 +26,7 @@ Public Module Runner
         Run("print: the statement holds the holder's rows", AddressOf KioskTests.PrintStatement)
         Run("print: the balance slip", AddressOf KioskTests.PrintBalance)
         Run("print: no statement rows disable Bt_Print", AddressOf KioskTests.NoStatement)
+        Run("print: a statement whose rows fail prints nothing and says so", AddressOf KioskTests.PrintFailed)
         Run("request: empty fields save nothing", AddressOf KioskTests.RequestEmpty)
         Run("request: a card holder's ID asks to see the card", AddressOf KioskTests.RequestCardHolder)
         Run("request: saved and mailed", AddressOf KioskTests.Request)

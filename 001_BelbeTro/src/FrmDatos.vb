@@ -127,8 +127,7 @@ Public Class FrmDatos
             ConnSQL.Close()
 
             ' Printing runs only after the stats update succeeds. Any exception here or further
-            ' down the print chain ends in the Catch below, which swallows it and leaves lblStatus
-            ' at its last text.
+            ' down the print chain ends in the Catch below, which tells it on lblStatus.
             If tipo = "E" Then
                 lblStatus.Text = "Imprimindo estado..."
                 Call DatosEncabezado("P")
@@ -138,6 +137,7 @@ Public Class FrmDatos
 
         Catch ex As Exception
             ConnSQL.Dispose()
+            lblStatus.Text = "No se pudo imprimir"
         End Try
     End Sub
 
@@ -205,12 +205,13 @@ Public Class FrmDatos
                 Directory.CreateDirectory("C:\Library")
             End If
 
-            ' UpdateStats swallows its own errors, so this Catch only sees a failure to create the
-            ' folder. In that case nothing is logged or printed.
+            ' UpdateStats handles its own errors, so this Catch only sees a failure to create the
+            ' folder. In that case nothing is logged or printed, and lblStatus tells it.
             Call UpdateStats(tipo)
 
 
         Catch ex As Exception
+            lblStatus.Text = "No se pudo imprimir"
         End Try
 
     End Sub
@@ -302,6 +303,7 @@ Public Class FrmDatos
         Catch ex As Exception
             i = 1
             ConnSQL.Dispose()
+            If type = "P" Then lblStatus.Text = "No se pudo imprimir"
 
         End Try
 
@@ -357,6 +359,7 @@ Public Class FrmDatos
         Catch ex As Exception
             i = 1
             ConnSQL.Dispose()
+            lblStatus.Text = "No se pudo imprimir"
 
         End Try
         ' GeneralXML sits outside the Try, so its file or print errors rise to the Catch in
@@ -552,8 +555,8 @@ Public Class FrmDatos
 
         writer.WriteStartElement("Details")
 
-        ' The writer is opened before this Try. If the query fails, Details.xml still closes with
-        ' an empty Details element, and the footer and printout still follow with no transactions.
+        ' The writer is opened before this Try. If the query or a row fails, the file is closed and
+        ' the error goes up to UpdateStats, so no statement prints without its transactions.
         Try
             If ConnSQL.State = ConnectionState.Closed Then
                 ConnSQL = New SqlClient.SqlConnection(ConnectionString)
@@ -589,6 +592,8 @@ Public Class FrmDatos
 
         Catch ex As Exception
             ConnSQL.Dispose()
+            writer.Close()
+            Throw
 
         End Try
         writer.WriteEndElement()
