@@ -185,6 +185,34 @@ Public Module KioskTests
         For Each text As String In {"tarjetas@belbetro.test", "Tienda Central - Solicitud Tarjeta Luis Mendoza", "3-222-111 Luis Mendoza 6000-2222 luis@correo.test - Tienda Central"}
             Check(mail.Contains(text), "the mail lacks " & text & ":" & vbLf & mail)
         Next
+        Click(Forms.FrmSolicitud.btClean)
+        Forms.FrmSolicitud.tbID.Text = "3-222-111"
+        Click(Forms.FrmSolicitud.tbName)
+        Equal("Luis Mendoza", Forms.FrmSolicitud.tbName.Text, "customer's name after btClean")
+    End Sub
+
+    ''' <summary>A request the database can't save, then one whose mail can't go out.</summary>
+    Public Sub RequestFailed()
+        Dim connection As String = BelbeTro.Module_connect.ConnectionString
+        Forms.FrmSolicitud.tbID.Text = "5-000-001"
+        Forms.FrmSolicitud.tbName.Text = "Rosa Vega"
+        Forms.FrmSolicitud.tbPhone.Text = "6000-3333"
+        Try
+            BelbeTro.Module_connect.ConnectionString = "Data Source=127.0.0.1,1;User ID=kiosco;Password=kiosco;Connect Timeout=5"
+            Click(Forms.FrmSolicitud.btRequest)
+        Finally
+            BelbeTro.Module_connect.ConnectionString = connection
+        End Try
+        Check(Forms.FrmSolicitud.lblError.Visible, "lblError is not shown")
+        Equal("No se pudo guardar la solicitud", Forms.FrmSolicitud.lblError.Text, "unsaved request")
+        Scalar("UPDATE Verifica.dbo.SendMail SET Port = '1'")
+        Try
+            Click(Forms.FrmSolicitud.btRequest)
+        Finally
+            Scalar("UPDATE Verifica.dbo.SendMail SET Port = '2525'")
+        End Try
+        Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM Verifica.dbo.SolicitudTarjeta WHERE CustomerID = @p0", "5-000-001")), "SolicitudTarjeta rows")
+        Equal("No se pudo enviar la solicitud", Forms.Form1.LblStatus.Text, "unsent mail")
     End Sub
 
     Public Sub RequestEmpty()

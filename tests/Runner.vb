@@ -30,6 +30,7 @@ Public Module Runner
         Run("request: empty fields save nothing", AddressOf KioskTests.RequestEmpty)
         Run("request: a card holder's ID asks to see the card", AddressOf KioskTests.RequestCardHolder)
         Run("request: saved and mailed", AddressOf KioskTests.Request)
+        Run("request: a failed save or mail is told", AddressOf KioskTests.RequestFailed)
         current = Nothing
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Environment.Exit(If(failed = 0, 0, 1))

@@ -361,11 +361,12 @@ Public Class Form1
             ' the body "M 7 N P E - S".
             email.Body = sMessage + " " + sID + " " + sName + " " + sPhone + " " + sEmail + " - " + sStore
 
-            ' Any send failure is caught here, so the caller cannot tell whether the mail went
-            ' out.
+            ' A send failure is caught here and told on LblStatus.
             server.Send(email)
 
         Catch ex As Exception
+            LblStatus.Text = "No se pudo enviar la solicitud"
+            LblStatus.Visible = True
         End Try
 
     End Sub

@@ -51,6 +51,7 @@ Public Class FrmSolicitud
         tbName.Text = ""
         tbPhone.Text = ""
         tbEmail.Text = ""
+        Validado = 0
         rbID.Checked = True
         lblError.Text = "CAMPOS OBLIGATORIOS"
         lblError.Visible = False
@@ -307,6 +308,8 @@ Public Class FrmSolicitud
             Form1.SendMailParams(tbID.Text, tbName.Text, tbPhone.Text, tbEmail.Text)
         Catch ex As Exception
             ConnSQL.Dispose()
+            lblError.Text = "No se pudo guardar la solicitud"
+            lblError.Visible = True
         End Try
     End Sub
     Private Sub validarTarjeta(ByVal sID As String)
@@ -335,6 +338,7 @@ Public Class FrmSolicitud
             End If
         Catch ex As Exception
             ConnSQL.Dispose()
+            validarUsuario(sID)
         End Try
     End Sub
     Private Sub validarUsuario(ByVal sID As String)
