@@ -80,7 +80,7 @@ Public Class FrmOfertas
 
             CargarFoto()
         Catch ex As Exception
-            MsgBox("LoadError:" & ex.Message.ToString, vbCritical)
+            MsgBox("LoadError:" & ex.Message, vbCritical)
         End Try
     End Sub
 
@@ -120,14 +120,14 @@ Public Class FrmOfertas
             ' Pictures are numbered 1 to Max on both server and disk. One failed request ends the
             ' loop, and files already saved are kept.
             For i = 1 To Max
-                Dim ftpRequest As HttpWebRequest
-                Dim ftpResponse As HttpWebResponse
+                Dim httpRequest As HttpWebRequest
+                Dim httpResponse As HttpWebResponse
                 Dim fs As FileStream
 
-                ftpRequest = WebRequest.Create("http://" & Webserver & "/" & i & ".jpg")
-                ftpResponse = ftpRequest.GetResponse()
+                httpRequest = WebRequest.Create("http://" & Webserver & "/" & i & ".jpg")
+                httpResponse = httpRequest.GetResponse()
 
-                Dim strm As Stream = ftpResponse.GetResponseStream()
+                Dim strm As Stream = httpResponse.GetResponseStream()
                 If Not Directory.Exists("C:\Imagenes\") Then
                     Directory.CreateDirectory("C:\Imagenes\")
                 End If
@@ -145,7 +145,7 @@ Public Class FrmOfertas
                 fs.Close()
 
                 strm.Close()
-                ftpResponse.Close()
+                httpResponse.Close()
 
                 Form1.LblStatus.Text = "Actualizando foto " & i.ToString & " de " & Maximo.ToString
                 ' The loop blocks the UI thread, so the label is repainted by hand.
@@ -167,7 +167,7 @@ Public Class FrmOfertas
             End If
 
         Catch ex As Exception
-            MsgBox("CargaError:" & ex.Message.ToString, vbCritical)
+            MsgBox("CargaError:" & ex.Message, vbCritical)
         End Try
     End Sub
     Private Sub IsFileOpen(ByVal file As FileInfo)
