@@ -89,13 +89,13 @@ Public Class FrmDatos
             ' A Nothing value would leave the parameter unsent and the query would fail; the
             ' coalesce sends an empty string instead.
             SQLCmd.Parameters.AddWithValue("@KioscoID", If(Form1.KioscoID, ""))
-            SQLCmd.Parameters.AddWithValue("@StoreID", Form1.StoreID.ToString)
+            SQLCmd.Parameters.AddWithValue("@StoreID", Form1.StoreID)
             SQLRead = SQLCmd.ExecuteReader
             ' Only a row whose trimmed values equal sIdent, KioscoID and StoreID exactly sets
             ' StatsID. With no such row, StatsID stays 0.
             Do While SQLRead.Read
-                If sIdent = Trim(SQLRead.GetValue(1)) And Form1.KioscoID = Trim(SQLRead.GetValue(2)) And Form1.StoreID.ToString = Trim(SQLRead.GetValue(3)) Then
-                    StatsID = Trim(SQLRead.GetValue(0)) 'Llave
+                If sIdent = Trim(SQLRead.GetValue(1)) And Form1.KioscoID = Trim(SQLRead.GetValue(2)) And Form1.StoreID = Trim(SQLRead.GetValue(3)) Then
+                    StatsID = SQLRead.GetValue(0) 'Llave
                 End If
             Loop
             SQLRead.Close()
@@ -147,7 +147,7 @@ Public Class FrmDatos
         ' Controls; otherwise Add throws.
         FrmTarjeta.TopLevel = False
         Form1.Panel1.Controls.Add(FrmTarjeta)
-        FrmTarjeta.Location = New Point(0)
+        FrmTarjeta.Location = New Point(0, 0)
         FrmTarjeta.Show()
         Me.Close()
         Form1.TmrVerOfertas.Enabled = True
@@ -166,21 +166,17 @@ Public Class FrmDatos
 
         ' FormatNumber throws on a non-numeric string, so sLimite, sDispo, sUltSaldo and sMin must
         ' hold numbers. Under a culture that groups with commas, 1500 becomes "B/. 1,500.00".
-        Dim c As String = FormatNumber(sLimite, 2)
-        Me.lblLimit.Text = "B/. " & c
+        Me.lblLimit.Text = "B/. " & FormatNumber(sLimite, 2)
         ' sLimit, sDisp and sMinimo keep the label text with its prefix. The header and footer XML
         ' reuse these strings, so changing the label format changes the printed statement.
         sLimit = Me.lblLimit.Text
 
-        Dim d As String = FormatNumber(sDispo, 2)
-        Me.LblDispo.Text = "B/. " & d
+        Me.LblDispo.Text = "B/. " & FormatNumber(sDispo, 2)
         sDisp = Me.LblDispo.Text
 
-        Dim e As String = FormatNumber(sUltSaldo, 2)
-        Me.LblUltSaldo.Text = "B/. " & e
+        Me.LblUltSaldo.Text = "B/. " & FormatNumber(sUltSaldo, 2)
 
-        Dim f As String = FormatNumber(sMin, 2)
-        Me.lblMinimo.Text = "B/. " & f
+        Me.lblMinimo.Text = "B/. " & FormatNumber(sMin, 2)
         sMinimo = Me.lblMinimo.Text
 
         ' Account and sIdent are joined by five spaces. This is the NoCuenta value written to
@@ -337,21 +333,21 @@ Public Class FrmDatos
                     zCedula = Trim(SQLRead.GetValue(0))
                     zCuenta = Trim(SQLRead.GetValue(1))
                     zNombre = Trim(SQLRead.GetValue(2))
-                    zLimite = "B/." & FormatNumber(SQLRead.GetValue(3), 2).ToString
-                    zUltSaldo = "B/." & FormatNumber(SQLRead.GetValue(4), 2).ToString
+                    zLimite = "B/." & FormatNumber(SQLRead.GetValue(3), 2)
+                    zUltSaldo = "B/." & FormatNumber(SQLRead.GetValue(4), 2)
                     ' Available credit is computed as Limite minus UltSaldo, not read from the
                     ' view: 1500 - 320.5 gives "B/.1,179.50". These amounts carry "B/." with no
                     ' space, unlike the statement's "B/. ".
-                    zDisponible = "B/." & FormatNumber(SQLRead.GetValue(3) - SQLRead.GetValue(4), 2).ToString
+                    zDisponible = "B/." & FormatNumber(SQLRead.GetValue(3) - SQLRead.GetValue(4), 2)
                     zFecUltCom = Trim(SQLRead.GetValue(5))
-                    zMonUltCompra = "B/." & FormatNumber(SQLRead.GetValue(6), 2).ToString
+                    zMonUltCompra = "B/." & FormatNumber(SQLRead.GetValue(6), 2)
                     zFecApe = Trim(SQLRead.GetValue(7))
                     zFecCorte = Trim(SQLRead.GetValue(8))
                     zPagarAntesDE = Trim(SQLRead.GetValue(9))
                     zCorte = Trim(SQLRead.GetValue(10))
                     zFecUltPago = Trim(SQLRead.GetValue(11))
-                    zMonUltPago = "B/." & FormatNumber(SQLRead.GetValue(12), 2).ToString
-                    zpago_minimo = "B/." & FormatNumber(SQLRead.GetValue(13), 2).ToString
+                    zMonUltPago = "B/." & FormatNumber(SQLRead.GetValue(12), 2)
+                    zpago_minimo = "B/." & FormatNumber(SQLRead.GetValue(13), 2)
                 End If
             Loop
             SQLRead.Close()
@@ -481,7 +477,7 @@ Public Class FrmDatos
         Call detalles()
     End Sub
 
-    Private Sub headerNode(sEmpresa As String, sProdcucto As String, sSucursal As String, sRuc As String, sTelefono As String,
+    Private Sub headerNode(sEmpresa As String, sProducto As String, sSucursal As String, sRuc As String, sTelefono As String,
                            sEstFecha As String, sNoCuenta As String, sNombre As String, sLimite As String, sDisponible As String,
                            sEstado As String, sPeriodoIni As String, sPeriodoFin As String, sSaldoAnt As String, sSaldoCierre As String, writer As XmlTextWriter)
         writer.WriteStartElement("Empresa")
