@@ -297,9 +297,9 @@ Public Class FrmSolicitud
             SQLCmd2.Parameters.AddWithValue("@CustomerPhone", tbPhone.Text)
             SQLCmd2.Parameters.AddWithValue("@CustomerEmail", tbEmail.Text)
             SQLAdap = New SqlClient.SqlDataAdapter(SQLCmd2)
-            Dim Cmdbulder As New SqlClient.SqlCommandBuilder(SQLAdap)
+            Dim CmdBuilder As New SqlClient.SqlCommandBuilder(SQLAdap)
             Dim SQLTable As New DataTable
-            SQLTable.Locale() = CultureInfo.InvariantCulture
+            SQLTable.Locale = CultureInfo.InvariantCulture
             SQLAdap.Fill(SQLTable)
             ConnSQL.Close()
             pKeyboard.Visible = False
