@@ -4,7 +4,7 @@ Public Class Form1
     Dim parametros() As String
     Public KioscoID As String
     Public StoreID As String
-    Dim sServer, sMainEmail, sPass, sFrom, sTo, sMessage, sSunject, sStore As String
+    Dim sServer, sMainEmail, sPass, sFrom, sTo, sMessage, sSubject, sStore As String
     Dim iPort As Integer
 
     Private Sub btTarjeta_Click(sender As Object, e As EventArgs) Handles btTarjeta.Click
@@ -187,8 +187,6 @@ Public Class Form1
 
     Private Sub BuscarPregunta()
 
-        Dim ID As String = KioscoID
-        Dim SID As String = StoreID
         Dim pregunta, pregID As String
         Dim bt01, bt02, bt03, bt04 As String
         Dim iError As Integer
@@ -250,7 +248,7 @@ Public Class Form1
         ' With no matching row the survey stays closed and Form1 tells so. A database error also
         ' keeps it closed.
         If iError = 0 And pregunta <> "" Then
-            Encuesta(ID, SID, pregunta, pregID, bt01, bt02, bt03, bt04)
+            Encuesta(KioscoID, StoreID, pregunta, pregID, bt01, bt02, bt03, bt04)
         ElseIf iError = 0 Then
             LblStatus.Text = "No hay encuesta disponible"
             LblStatus.Visible = True
